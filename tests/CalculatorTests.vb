@@ -37,6 +37,12 @@ Public Class CalculatorTests
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {e})
     End Sub
 
+    Private Function TypeAndEnter(text As String) As String
+        Type(text)
+        Press(Keys.Enter)
+        Return Display
+    End Function
+
     Private ReadOnly Property Display As String
         Get
             Return form.Controls("txtCal").Text
@@ -74,12 +80,8 @@ Public Class CalculatorTests
         Type("01000000+00010000")
         Click("btnEqual")
         Assert.Equal("01:01:00:00", Display)
-        Type("-00020000")
-        Press(Keys.Enter)
-        Assert.Equal("00:23:00:00", Display)
-        Type("*00000002")
-        Press(Keys.Enter)
-        Assert.Equal("01:22:00:00", Display)
+        Assert.Equal("00:23:00:00", TypeAndEnter("-00020000"))
+        Assert.Equal("01:22:00:00", TypeAndEnter("*00000002"))
         Click("btnDiv")
         Type("00000005")
         Click("btnEqual")
@@ -92,12 +94,8 @@ Public Class CalculatorTests
         CType(form.Controls("chkDD"), CheckBox).Checked = False
         Assert.Equal("", Display)
         Assert.DoesNotContain("DAY", form.Controls("lblFormat").Text)
-        Type("010000")
-        Press(Keys.Enter)
-        Assert.Equal("01:00:00", Display)
-        Type("+000100")
-        Press(Keys.Enter)
-        Assert.Equal("00:01:01:00", Display)
+        Assert.Equal("01:00:00", TypeAndEnter("010000"))
+        Assert.Equal("00:01:01:00", TypeAndEnter("+000100"))
     End Sub
 
     <Fact>
@@ -114,9 +112,7 @@ Public Class CalculatorTests
         Type("01000000+00010000")
         Click("btnC")
         Assert.Equal("", Display)
-        Type("00010000")
-        Press(Keys.Enter)
-        Assert.Equal("00:01:00:00", Display)
+        Assert.Equal("00:01:00:00", TypeAndEnter("00010000"))
     End Sub
 
     <Fact>
@@ -124,25 +120,17 @@ Public Class CalculatorTests
         Type("01000000+0100")
         Assert.True(ShowsMessage(Sub() Press(Keys.Enter)))
         Assert.Equal("", Display)
-        Type("00010000")
-        Press(Keys.Enter)
-        Assert.Equal("00:01:00:00", Display)
+        Assert.Equal("00:01:00:00", TypeAndEnter("00010000"))
     End Sub
 
     <Fact>
     Public Sub NothingIsComputedUnlessBothOperandsAreAboveZero()
-        Type("00000000+00010000")
-        Press(Keys.Enter)
-        Assert.Equal("00:01:00:00", Display)
-        Type("+00000000")
-        Press(Keys.Enter)
-        Assert.Equal("00:00:00:00", Display)
+        Assert.Equal("00:01:00:00", TypeAndEnter("00000000+00010000"))
+        Assert.Equal("00:00:00:00", TypeAndEnter("+00000000"))
     End Sub
 
     <Fact>
     Public Sub DivisionDropsAFractionalSecond()
-        Type("00000010/00000003")
-        Press(Keys.Enter)
-        Assert.Equal("00:00:00:03", Display)
+        Assert.Equal("00:00:00:03", TypeAndEnter("00000010/00000003"))
     End Sub
 End Class
