@@ -95,6 +95,7 @@ Public Class Calculator
         Dim iHrs As Long
         Dim iMin As Long
         Dim iTotSec As Double
+        Dim sSign As String = ""
 
         Operand2 = getOperand()
         ' Nothing is computed unless both operands are above zero. Otherwise the text box keeps
@@ -109,6 +110,13 @@ Public Class Calculator
                 iTotSec = operand1 / Operand2
             ElseIf (opr = "*") Then
                 iTotSec = operand1 * Operand2
+            End If
+
+            ' A negative total (a larger time subtracted from a smaller one) is split as its size,
+            ' and the result gets a leading "-".
+            If iTotSec < 0 Then
+                sSign = "-"
+                iTotSec = -iTotSec
             End If
 
             ' calculate days.
@@ -130,7 +138,7 @@ Public Class Calculator
 
             ' The result always shows all four fields, whatever units are checked. Division can
             ' leave a fractional second, and Floor drops it here.
-            Me.txtCal.Text = format(iDay) & ":" & format(iHrs) & ":" & format(iMin) & ":" & format(Math.Floor(iTotSec))
+            Me.txtCal.Text = sSign & format(iDay) & ":" & format(iHrs) & ":" & format(iMin) & ":" & format(Math.Floor(iTotSec))
         End If
         i = 0
     End Sub

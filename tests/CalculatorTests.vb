@@ -86,6 +86,7 @@ Public Class CalculatorTests
         Type("00000005")
         Click("btnEqual")
         Assert.Equal("00:09:12:00", Display)
+        Assert.Equal("-00:00:48:00", TypeAndEnter("-00100000"))
     End Sub
 
     <Fact>
