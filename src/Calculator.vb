@@ -275,7 +275,7 @@ Public Class Calculator
         Me.txtCal.Text = strMemory
     End Sub
 
-    Private Sub btnCE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMS.Click
+    Private Sub btnMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMS.Click
         ' Stores the raw text. It is only checked when an operator or "=" reads it after MR.
         strMemory = Me.txtCal.Text
     End Sub
