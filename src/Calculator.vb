@@ -213,15 +213,15 @@ Public Class Calculator
     End Sub
     'get Value for day, hrs, mm and ss respectively
     Private Function getVal() As Double
-        Dim doubleToReturn As Long = 0
+        Dim valueToReturn As Long = 0
         If (Me.arrSplit.Length > 0) Then
             ' Fields are read left to right in the fixed order day, hour, minute, second, and only
             ' for checked units. With HH and SS checked, "02:30" gives 2 * 3600 + 30 = 7230
             ' seconds.
-            doubleToReturn = CLng(Me.arrSplit.GetValue(i))
+            valueToReturn = CLng(Me.arrSplit.GetValue(i))
             i = i + 1
         End If
-        Return doubleToReturn
+        Return valueToReturn
     End Function
     'Calculate single operand using textbox
     Private Function getOperand() As Long
